@@ -35,17 +35,17 @@ Module Server
         Dim company = CInt(body.Element(Ns + "MoverCompanyID"))
         If Not Enquiries.ContainsKey(company) Then Enquiries(company) = New List(Of XElement)
         Dim held = Enquiries(company)
+        Dim fields = From field In body.Elements() Where field.Name.LocalName <> "MoverCompanyID" Select New XElement(field.Name.LocalName, field.Value)
         Select Case body.Name.LocalName
             Case "SubmitEnquiries"
-                held.Add(New XElement("Enquiry", New XAttribute("Number", held.Count + 1),
-                    From field In body.Elements() Where field.Name.LocalName <> "MoverCompanyID" Select New XElement(field.Name.LocalName, field.Value)))
+                held.Add(New XElement("Enquiry", New XAttribute("Number", held.Count + 1), fields))
                 Return held.Count.ToString()
             Case "GetEnquiries"
                 Return If(held.Count = 0, "", New XElement("Enquiries", held).ToString())
             Case "GetJobComment"
                 Return String.Join(vbLf, From enquiry In held Select enquiry.Element("ClientNotes").Value)
             Case "SetQuestions"
-                Questions(company) = New XElement("Questions", From field In body.Elements() Where field.Name.LocalName <> "MoverCompanyID" Select New XElement(field.Name.LocalName, field.Value))
+                Questions(company) = New XElement("Questions", fields)
                 Return "True"
             Case "GetQuestions"
                 Return If(Questions.ContainsKey(company), Questions(company).ToString(), "")

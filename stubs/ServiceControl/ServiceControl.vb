@@ -18,7 +18,7 @@ Module ServiceControl
                 ServiceState.Write(name, "Stopped")
                 Console.WriteLine("The " & name & " service was stopped successfully.")
             Case "DELETE"
-                IO.File.Delete(IO.Path.Combine(ServiceState.Folder, name))
+                ServiceState.Remove(name)
                 Console.WriteLine("[SC] DeleteService SUCCESS")
             Case Else
                 Console.Error.WriteLine("Unknown command: " & args(0))

@@ -34,6 +34,10 @@ Public Module ServiceState
     Public Sub Write(name As String, state As String)
         IO.File.WriteAllText(IO.Path.Combine(Folder, name), state)
     End Sub
+
+    Public Sub Remove(name As String)
+        IO.File.Delete(IO.Path.Combine(Folder, name))
+    End Sub
 End Module
 
 Public Enum ServiceStartMode
