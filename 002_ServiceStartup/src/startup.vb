@@ -40,11 +40,12 @@ Partial Public Class startup
                         If .ExitCode <> 0 Then
                             MsgBox("An error occured trying to stop the MoveMan Live Windows Service." & vbCrLf & _
                                     "Error info: FileName=" & .StartInfo.FileName & "; Arguments=" & .StartInfo.Arguments & vbCrLf & _
-                                    "Description: " & .StartInfo.Verbs.ToString, _
+                                    "Description: exit code " & .ExitCode, _
                                     MsgBoxStyle.Critical, My.Application.Info.ProductName)
                         Else
                             MsgBox("MoveMan Live service stopped.")
                         End If
+                        .Dispose()
 
                     End With
 
@@ -61,17 +62,19 @@ Partial Public Class startup
                         If .ExitCode <> 0 Then
                             MsgBox("An error occured trying to uninstall the MoveMan Live Windows Service." & vbCrLf & _
                                     "Error info: FileName=" & .StartInfo.FileName & "; Arguments=" & .StartInfo.Arguments & vbCrLf & _
-                                    "Description: " & .StartInfo.Verbs.ToString, _
+                                    "Description: exit code " & .ExitCode, _
                                     MsgBoxStyle.Critical, My.Application.Info.ProductName)
                         Else
                             MsgBox("MoveMan Live service Uninstalled.")
                         End If
+                        .Dispose()
                     End With
 
                     Exit For
                 Else
                     ' Starting a service that is already running throws, which lands in ErrHand.
                     myService.Start()
+                    myService.Dispose()
 
                     MsgBox("Started MoveMan Live Windows Service")
                 End If

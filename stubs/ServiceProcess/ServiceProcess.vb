@@ -2,6 +2,7 @@
 ' Mono's own with MONO_PATH. The installed services are files in one folder, named by the
 ' setting STANDIN_SERVICES_DIR, one file a service, holding "Running" or "Stopped".
 Public Class ServiceController
+    Inherits ComponentModel.Component
     Public ReadOnly Property ServiceName As String
 
     Public Sub New(name As String)
