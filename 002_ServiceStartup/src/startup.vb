@@ -27,7 +27,7 @@ Partial Public Class startup
                 Dim myService As New ServiceController("MoveMan Live")
                 ' Command() returns the whole argument string, so only an exact "/s" or "/u"
                 ' selects those branches; anything else starts the service.
-                If Command().ToString = "/s" Then
+                If Command() = "/s" Then
                     Dim myProcess As New System.Diagnostics.Process
                     With myProcess
                         .StartInfo.FileName = "NET.EXE"
@@ -51,7 +51,7 @@ Partial Public Class startup
 
                     Exit For
 
-                ElseIf Command().ToString = "/u" Then
+                ElseIf Command() = "/u" Then
                     Dim myProcess As New System.Diagnostics.Process
                     With myProcess
                         .StartInfo.FileName = "SC.EXE"
