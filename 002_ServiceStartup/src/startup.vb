@@ -80,8 +80,7 @@ Partial Public Class startup
                 End If
             End If
         Next
-        ' Same variable as bfound, since Visual Basic names ignore case.
-        If bFound = False Then
+        If bfound = False Then
             MsgBox("Could not find MoveMan Live Windows Service", MsgBoxStyle.Critical, "MoveMan Live")
         End If
 
