@@ -92,6 +92,6 @@ ErrHand:
 
         MsgBox("There was an error trying to start the MoveMan Live Windows Service: " & Err.Description, MsgBoxStyle.Critical, "MoveMan Live")
 
-Close()
+        Close()
     End Sub
 End Class
